@@ -20,7 +20,8 @@ Public Class SilentTests
         ' Mono reads no user setting from LiveUpdate.exe.config, so the copy checks the server at
         ' the settings' default address: the update server stand-in serves the test's folder there.
         Dim strFolder As String = New Uri(MakeServer("readme.txt,1.1,\,False")).LocalPath
-        Dim prcServer As Process = Process.Start(New ProcessStartInfo("python3", "-m http.server " & New Uri(My.Settings.UpdateServer).Port & " --bind " & New Uri(My.Settings.UpdateServer).Host & " --directory " & strFolder) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Dim uriServer As New Uri(My.Settings.UpdateServer)
+        Dim prcServer As Process = Process.Start(New ProcessStartInfo("python3", "-m http.server " & uriServer.Port & " --bind " & uriServer.Host & " --directory " & strFolder) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         Try
             For i As Integer = 1 To 100
                 Try

@@ -17,8 +17,9 @@ Public MustInherit Class UpdaterTest
         Dim xml As String = "<files>"
         For Each entry As String In entries
             Dim f() As String = entry.Split(","c)
-            File.WriteAllText(Path.Combine(folder, f(0)), "content of " & f(0))
-            xml &= String.Format("<file name=""{0}"" size=""{1}"" version=""{2}"" path=""{3}"" comreg=""{4}"" />", f(0), New FileInfo(Path.Combine(folder, f(0))).Length, f(1), f(2), f(3))
+            Dim content As String = "content of " & f(0)
+            File.WriteAllText(Path.Combine(folder, f(0)), content)
+            xml &= String.Format("<file name=""{0}"" size=""{1}"" version=""{2}"" path=""{3}"" comreg=""{4}"" />", f(0), content.Length, f(1), f(2), f(3))
         Next
         File.WriteAllText(Path.Combine(folder, "update.xml"), xml & "</files>")
         Return New Uri(folder & "/").AbsoluteUri

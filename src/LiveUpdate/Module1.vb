@@ -83,7 +83,8 @@ Module Module1
             Dim installed As New Dictionary(Of String, String)
             If IO.File.Exists(VersionFile) Then
                 For Each strLine As String In IO.File.ReadAllLines(VersionFile)
-                    installed(strLine.Split("="c)(0)) = strLine.Split("="c)(1)
+                    Dim strParts() As String = strLine.Split("="c)
+                    installed(strParts(0)) = strParts(1)
                 Next
             End If
             Return installed
