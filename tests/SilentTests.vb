@@ -9,13 +9,21 @@ Public Class SilentTests
         Assert.True(Process.Start(Path.Combine(strProgram, "LiveUpdate.exe"), "/silent").WaitForExit(60000))
     End Sub
 
-    <Fact>
-    Public Sub SilentStartUpdatesRestartsTheMainProgramAndEnds()
+    ''' <summary>
+    ''' Copies the program to a folder of its own; returns the folder.
+    ''' </summary>
+    Private Shared Function CopyProgram() As String
         Dim strProgram As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(strProgram)
         For Each strFile As String In Directory.GetFiles(Application.StartupPath)
             File.Copy(strFile, Path.Combine(strProgram, Path.GetFileName(strFile)))
         Next
+        Return strProgram
+    End Function
+
+    <Fact>
+    Public Sub SilentStartUpdatesRestartsTheMainProgramAndEnds()
+        Dim strProgram As String = CopyProgram()
         Dim strLog As String = Path.Combine(strProgram, "VistaManager.log")
         ' Mono reads no user setting from LiveUpdate.exe.config, so the copy checks the server at
         ' the settings' default address: the update server stand-in serves the test's folder there.
@@ -43,6 +51,23 @@ Public Class SilentTests
             Assert.Single(File.ReadAllLines(strLog))
         Finally
             prcServer.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SilentStartWithNoServerRestartsTheMainProgram()
+        Dim strProgram As String = CopyProgram()
+        Dim prcUpdater As Process = Process.Start(Path.Combine(strProgram, "LiveUpdate.exe"), "/silent")
+        Try
+            For i As Integer = 1 To 300
+                If File.Exists(Path.Combine(strProgram, "VistaManager.log")) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+
+            Assert.True(File.Exists(Path.Combine(strProgram, "VistaManager.log")))
+        Finally
+            ' The updater waits on its error message.
+            If Not prcUpdater.HasExited Then prcUpdater.Kill()
         End Try
     End Sub
 End Class

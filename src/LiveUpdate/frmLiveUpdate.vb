@@ -150,6 +150,13 @@ Public Class frmLiveUpdate
                 Exit Try
             End If
         Catch ex As Exception
+            ' The update failed, and in silent mode the hidden form cannot be closed by the user: the
+            ' main program, stopped for the download, is started again, the error is shown and the
+            ' updater ends.
+            If Process.GetProcessesByName("VistaManager").Length = 0 Then Shell(Application.StartupPath & "\VistaManager.exe", AppWinStyle.NormalFocus)
+            NotifyIcon1.Visible = False
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
         End Try
         Me.Cursor = Cursors.Default
     End Sub
