@@ -62,6 +62,9 @@ Public Class frmLiveUpdate
                     e.AllowPageChange = True
             End Select
         Catch ex As Exception
+            ' The check failed: the connecting indicator goes and the tip says why.
+            picConSer.Visible = False
+            lblConnectTip.Text = ex.Message
         End Try
         AdvancedWizard1.NextButtonEnabled = True
         Application.DoEvents()
