@@ -21,6 +21,16 @@ Public Class SilentTests
         Return strProgram
     End Function
 
+    ''' <summary>
+    ''' Waits up to 10 s for a file, such as the log the main program's stand-in writes when it starts.
+    ''' </summary>
+    Private Shared Sub WaitFor(ByVal strFile As String)
+        For i As Integer = 1 To 100
+            If File.Exists(strFile) Then Exit Sub
+            Threading.Thread.Sleep(100)
+        Next
+    End Sub
+
     <Fact>
     Public Sub SilentStartUpdatesRestartsTheMainProgramAndEnds()
         Dim strProgram As String = CopyProgram()
@@ -42,10 +52,7 @@ Public Class SilentTests
 
             RunSilent(strProgram)
             Assert.Equal("content of readme.txt", File.ReadAllText(Path.Combine(strProgram, "readme.txt")))
-            For i As Integer = 1 To 100
-                If File.Exists(strLog) Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
+            WaitFor(strLog)
             RunSilent(strProgram)
 
             Assert.Single(File.ReadAllLines(strLog))
@@ -57,14 +64,12 @@ Public Class SilentTests
     <Fact>
     Public Sub SilentStartWithNoServerRestartsTheMainProgram()
         Dim strProgram As String = CopyProgram()
+        Dim strLog As String = Path.Combine(strProgram, "VistaManager.log")
         Dim prcUpdater As Process = Process.Start(Path.Combine(strProgram, "LiveUpdate.exe"), "/silent")
         Try
-            For i As Integer = 1 To 300
-                If File.Exists(Path.Combine(strProgram, "VistaManager.log")) Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
+            WaitFor(strLog)
 
-            Assert.True(File.Exists(Path.Combine(strProgram, "VistaManager.log")))
+            Assert.True(File.Exists(strLog))
         Finally
             ' The updater waits on its error message.
             If Not prcUpdater.HasExited Then prcUpdater.Kill()
