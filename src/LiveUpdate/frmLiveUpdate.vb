@@ -4,7 +4,7 @@ Public Class frmLiveUpdate
     Dim leftLogo As Image
 
 #Region "窗体事件"
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLiveUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Silent mode keeps the form invisible from the start; it is hidden for good once page 1
         ' is reached.
         If PublicArg.Arg Then
