@@ -77,7 +77,7 @@ Public Class frmLiveUpdate
                 ' Outside silent mode, page 1 only shows the list and waits for Next.
                 If PublicArg.Arg Then
                     Me.Hide()
-                    NotifyIcon1.Text = Me.Text & " " + "Updating..."
+                    NotifyIcon1.Text = Me.Text & " Updating..."
                     NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
                     NotifyIcon1.BalloonTipText = "Updating..."
                     NotifyIcon1.BalloonTipTitle = Me.Text
